@@ -34,7 +34,6 @@ Public Class frmMainT
         con.Close()
     End Sub
     Private Sub cmbSefer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSefer.SelectedIndexChanged
-        If cmbSefer.SelectedIndex < 0 Then Exit Sub
         SeferIdChoose = cmbSefer.SelectedValue
         dsParasha = New DataSet
         daParasha = New OleDbDataAdapter("SELECT ParashaId, Parasha FROM tblParasha WHERE SeferId = @SeferId ORDER BY ParashaId", con)
@@ -49,7 +48,6 @@ Public Class frmMainT
     ''' read again.
     ''' </summary>
     Private Sub cmbParasha_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbParasha.SelectedIndexChanged, cmbParasha.DropDownClosed
-        If cmbParasha.SelectedIndex < 0 Then Exit Sub
         ParashaIdChoose = cmbParasha.SelectedValue
         dsPasuk = New DataSet
         daPasuk = New OleDbDataAdapter("SELECT PasukId, PerekNum, PasukNum, Pasuk FROM tblPasuk WHERE ParashaId = @ParashaId ORDER BY PasukId", con)
