@@ -46,6 +46,25 @@ Public Class ChidushimTests
     End Sub
 
     <Fact>
+    Sub NewChidushGoesToTheMainWindowsVerseAfterAListEnteredAnother()
+        Dim pasuk As String() = Nothing
+        WithLists(Sub() AddChidush(2, "בתהו"),
+                  (Function(main) main.btnChidusheiParasha, Sub(chidushim) chidushim.Close()),
+                  (Function(main) main.btnChidushChadash,
+                   Sub(chidushim)
+                       chidushim.txtChidush.Text = "באור"
+                       Later(Sub() Answer(True))
+                       chidushim.btnSaveNewChidush.PerformClick()
+                   End Sub),
+                  (Function(main) main.btnChidusheiPasuk,
+                   Sub(chidushim)
+                       pasuk = chidushim.dtgChidushim.Rows.Cast(Of DataGridViewRow).Select(Function(row) CStr(row.Cells("Chidush").Value)).ToArray()
+                       chidushim.Close()
+                   End Sub))
+        Assert.Equal({"באור"}, pasuk)
+    End Sub
+
+    <Fact>
     Sub SavingEmptyTextShowsTheErrorAndWritesNothing()
         Dim titles As New List(Of String), stillOpen As Boolean
         WithLists(Nothing,
