@@ -564,6 +564,8 @@ DoneLooking:
                 strAhadot = "ט"
         End Select
         strIvrit = strMeot & strAssarot & strAhadot
+        ' 15 and 16 are written 9+6 and 9+7, as in fGimatria.
+        strIvrit = Replace(Replace(strIvrit, "יה", "טו"), "יו", "טז")
         If Len(strIvrit) >= 2 Then
             strIvrit = Mid(strIvrit, 1, Len(strIvrit) - 1) & """" & Mid(strIvrit, Len(strIvrit), 1)
         End If

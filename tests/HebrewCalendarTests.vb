@@ -20,5 +20,7 @@ Public Class HebrewCalendarTests
     Sub FifteenAndSixteenAreWrittenTetVavAndTetZayin()
         Assert.Equal("ט""ו", HebrewCalendar.fGimatria(15))
         Assert.Equal("ט""ז", HebrewCalendar.fGimatria(16))
+        Assert.Equal("ז טבת תשט""ו", HebrewCalendar.GregToHeb(New Date(1955, 1, 1), 0, 0, 0))
+        Assert.Equal("יט טבת תשט""ז", HebrewCalendar.GregToHeb(New Date(1956, 1, 3), 0, 0, 0))
     End Sub
 End Class
