@@ -6,11 +6,7 @@ Imports Microsoft.Reporting.WinForms
 
 Public Class frmChidushim
     Dim con As New OleDbConnection
-    Dim ds As New DataSet
-    Dim da As New OleDbDataAdapter
     Dim sql As String
-    Dim incDec As Integer
-    Dim MaxRows As Integer
     Dim dsSefer As New DataSet
     Dim daSefer As New OleDbDataAdapter
     Dim dsParasha As New DataSet
@@ -233,7 +229,6 @@ L0:
     End Sub
     Private Sub dtgChidushim_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dtgChidushim.CellEnter
         Dim i As Integer = dtgChidushim.CurrentRow.Index
-        Dim BozeLeTzaroch As Integer = 0
         ' From here on, a failing line, such as a null cell or an unparsable date, is skipped. The
         ' labels it would have set keep their earlier values.
         On Error Resume Next
