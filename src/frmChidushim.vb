@@ -26,7 +26,7 @@ Public Class frmChidushim
     Dim AdPic As String
     Dim AdsMone As Integer
     Dim Ran As New Random
-    Dim LoPaeilInternrt As Boolean = True
+    Dim InternetPaeil As Boolean = True
 
     Private Sub frmChidushim_Load(sender As Object, e As EventArgs) Handles Me.Load
         con.ConnectionString = DbProvider & DbSource
@@ -71,7 +71,7 @@ Public Class frmChidushim
         End Select
         Exit Sub
 L0:
-        LoPaeilInternrt = False
+        InternetPaeil = False
         Select Case SugChidush
             Case 1
                 lblKoteret.Text = "חידושי תורה לספר " & frmMainT.cmbSefer.Text
@@ -522,7 +522,7 @@ L0:
     End Sub
     Private Sub tmrNow_Tick(sender As Object, e As EventArgs) Handles tmrNow.Tick
         lblTime.Text = Format(Now(), "HH:mm:ss")
-        If LoPaeilInternrt = True Then
+        If InternetPaeil = True Then
             ' Characters 7-8 of "HH:mm:ss" are the seconds, so a new ad is picked every 15
             ' seconds, at :00, :15, :30 and :45.
             If Mid(lblTime.Text, 7, 2) = "00" Or
@@ -532,7 +532,7 @@ L0:
                 Call HatzegAds()
             End If
         Else
-            ' This runs on every tick once LoPaeilInternrt is False. It hides the ad and link
+            ' This runs on every tick once InternetPaeil is False. It hides the ad and link
             ' panels and puts plain text in the remaining labels.
             lblVaadClick.Text = "https://vaadbait.calranix.example"
             pnlPirsomot.Visible = False
