@@ -122,10 +122,10 @@ L0:
         ' name. Keep the SELECT list in this order and keep these names in all three queries.
         sql = "SELECT tblChidush.ChidushId, tblChidush.LoaziDate, tblChidush.HebDate, tblChidush.PasukId, tblPasuk.Pasuk, tblPasuk.SeferId, tblParasha.Parasha, tblPasuk.PerekNum, tblPasuk.PasukNum, tblChidush.Chidush FROM (tblChidush INNER JOIN tblPasuk ON tblChidush.PasukId = tblPasuk.PasukId) INNER JOIN tblParasha ON tblPasuk.ParashaId = tblParasha.ParashaId WHERE (((tblPasuk.PasukId)=" & PasukIdChoose & ")) ORDER BY tblChidush.PasukId"
         daPasuk = New OleDbDataAdapter(sql, con)
-        daPasuk.Fill(dsPasuk, "ChidushimParashaist")
+        daPasuk.Fill(dsPasuk, "ChidushimParashaList")
         With dtgChidushim
             .DataSource = Nothing
-            .DataSource = dsPasuk.Tables("ChidushimParashaist")
+            .DataSource = dsPasuk.Tables("ChidushimParashaList")
             .Columns(0).HeaderText = "קוד חידוש"
             .Columns(0).Visible = False
             .Columns(1).HeaderText = "תאריך לועזי"
@@ -153,10 +153,10 @@ L0:
         dsParasha.Clear()
         sql = "SELECT tblChidush.ChidushId, tblChidush.LoaziDate, tblChidush.HebDate, tblChidush.PasukId, tblPasuk.Pasuk, tblPasuk.SeferId, tblParasha.Parasha, tblPasuk.PerekNum, tblPasuk.PasukNum, tblChidush.Chidush FROM (tblChidush INNER JOIN tblPasuk ON tblChidush.PasukId = tblPasuk.PasukId) INNER JOIN tblParasha ON tblPasuk.ParashaId = tblParasha.ParashaId WHERE (((tblPasuk.ParashaId)=" & ParashaIdChoose & ")) ORDER BY tblChidush.PasukId"
         daParasha = New OleDbDataAdapter(sql, con)
-        daParasha.Fill(dsParasha, "ChidushimParashaist")
+        daParasha.Fill(dsParasha, "ChidushimParashaList")
         With dtgChidushim
             .DataSource = Nothing
-            .DataSource = dsParasha.Tables("ChidushimParashaist")
+            .DataSource = dsParasha.Tables("ChidushimParashaList")
             .Columns(0).HeaderText = "קוד חידוש"
             .Columns(0).Visible = False
             .Columns(1).HeaderText = "תאריך לועזי"
@@ -184,10 +184,10 @@ L0:
         dsSefer.Clear()
         sql = "SELECT tblChidush.ChidushId, tblChidush.LoaziDate, tblChidush.HebDate, tblChidush.PasukId, tblPasuk.Pasuk, tblPasuk.SeferId, tblParasha.Parasha, tblPasuk.PerekNum, tblPasuk.PasukNum, tblChidush.Chidush FROM (tblChidush INNER JOIN tblPasuk ON tblChidush.PasukId = tblPasuk.PasukId) INNER JOIN tblParasha ON tblPasuk.ParashaId = tblParasha.ParashaId WHERE (((tblPasuk.SeferId)=" & SeferIdChoose & ")) ORDER BY tblChidush.PasukId"
         daSefer = New OleDbDataAdapter(sql, con)
-        daSefer.Fill(dsSefer, "ChidushimSeferist")
+        daSefer.Fill(dsSefer, "ChidushimSeferList")
         With dtgChidushim
             .DataSource = Nothing
-            .DataSource = dsSefer.Tables("ChidushimSeferist")
+            .DataSource = dsSefer.Tables("ChidushimSeferList")
             .Columns(0).HeaderText = "קוד חידוש"
             .Columns(0).Visible = False
             .Columns(1).HeaderText = "תאריך לועזי"
