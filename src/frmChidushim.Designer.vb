@@ -34,7 +34,7 @@ Partial Class frmChidushim
         Me.btnAddNewChidush = New System.Windows.Forms.Button()
         Me.btnSaveNewChidush = New System.Windows.Forms.Button()
         Me.btnUpdateChidush = New System.Windows.Forms.Button()
-        Me.lblBecharChiduch = New System.Windows.Forms.Label()
+        Me.lblBecharChidush = New System.Windows.Forms.Label()
         Me.dtgChidushim = New System.Windows.Forms.DataGridView()
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -187,16 +187,16 @@ Partial Class frmChidushim
         Me.btnUpdateChidush.Text = "עדכן שינויים לחידוש זה"
         Me.btnUpdateChidush.UseVisualStyleBackColor = True
         '
-        'lblBecharChiduch
+        'lblBecharChidush
         '
-        Me.lblBecharChiduch.AutoSize = True
-        Me.lblBecharChiduch.BackColor = System.Drawing.Color.Transparent
-        Me.lblBecharChiduch.ForeColor = System.Drawing.Color.White
-        Me.lblBecharChiduch.Location = New System.Drawing.Point(657, 20)
-        Me.lblBecharChiduch.Name = "lblBecharChiduch"
-        Me.lblBecharChiduch.Size = New System.Drawing.Size(100, 13)
-        Me.lblBecharChiduch.TabIndex = 306
-        Me.lblBecharChiduch.Text = "בחר חידוש להצגה"
+        Me.lblBecharChidush.AutoSize = True
+        Me.lblBecharChidush.BackColor = System.Drawing.Color.Transparent
+        Me.lblBecharChidush.ForeColor = System.Drawing.Color.White
+        Me.lblBecharChidush.Location = New System.Drawing.Point(657, 20)
+        Me.lblBecharChidush.Name = "lblBecharChidush"
+        Me.lblBecharChidush.Size = New System.Drawing.Size(100, 13)
+        Me.lblBecharChidush.TabIndex = 306
+        Me.lblBecharChidush.Text = "בחר חידוש להצגה"
         '
         'dtgChidushim
         '
@@ -285,7 +285,7 @@ Partial Class frmChidushim
         '
         Me.Panel2.BackColor = System.Drawing.Color.DodgerBlue
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.Panel2.Controls.Add(Me.lblBecharChiduch)
+        Me.Panel2.Controls.Add(Me.lblBecharChidush)
         Me.Panel2.Controls.Add(Me.btnPrint)
         Me.Panel2.Controls.Add(Me.dtgChidushim)
         Me.Panel2.Location = New System.Drawing.Point(2, 56)
@@ -577,7 +577,7 @@ Partial Class frmChidushim
     Friend WithEvents btnAddNewChidush As Button
     Friend WithEvents btnSaveNewChidush As Button
     Friend WithEvents btnUpdateChidush As Button
-    Friend WithEvents lblBecharChiduch As Label
+    Friend WithEvents lblBecharChidush As Label
     Friend WithEvents dtgChidushim As DataGridView
     Friend WithEvents btnPrint As Button
     Friend WithEvents Label3 As Label

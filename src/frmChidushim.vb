@@ -257,7 +257,7 @@ L0:
         btnAddNewChidush.Visible = False
         btnUpdateChidush.Visible = False
         btnDeleteChidush.Visible = False
-        lblBecharChiduch.Visible = False
+        lblBecharChidush.Visible = False
         btnPrint.Visible = False
         dtgChidushim.Visible = False
         lblTaarichLoazi.Text = Today.Date.ToString("dd/MM/yyyy")
@@ -308,7 +308,7 @@ L0:
         btnAddNewChidush.Visible = True
         btnUpdateChidush.Visible = True
         btnDeleteChidush.Visible = True
-        lblBecharChiduch.Visible = True
+        lblBecharChidush.Visible = True
         btnPrint.Visible = True
         dtgChidushim.Visible = True
         btnSaveNewChidush.Visible = False
