@@ -57,27 +57,27 @@ Module HebrewCalendar
 
     Function Tishrei1(ByVal nYearH As Integer) As Date
 
-        Dim nMoladDayHalokim, nMoladHoursHalokim, nMoladHalokim, nMoladYear, nMoladMonth, nMoladDate As Integer
+        Dim nMoladDays, nMoladHoursHalokim, nMoladHalokim, nMoladMonths, nMoladHours, nMoladDate As Integer
         Dim dTishrei1 As Date
         Dim dtDay As Integer
 
-        nMoladYear = MonSinceFirstMolad(nYearH) ' The months since the first molad 
+        nMoladMonths = MonSinceFirstMolad(nYearH) ' The months since the first molad 
 
         ' A month is 29 days, 12 hours and 793 halokim, with 1080 halokim to the hour. Each part
         ' is added in its own unit and carried upward so the values stay small integers.
-        nMoladHalokim = nMoladYear * 793      ' Added 793 halokim for each month
+        nMoladHalokim = nMoladMonths * 793      ' Added 793 halokim for each month
         nMoladHalokim += 204 ' Halokim of the first molad
         nMoladHoursHalokim = Int(nMoladHalokim / 1080) ' Number of hours that passed since first molad 
         nMoladHalokim = nMoladHalokim Mod 1080 ' Left measured in halokim
 
         ' Hours carried from the halokim, plus 12 hours per month.
-        nMoladMonth = nMoladHoursHalokim + nMoladYear * 12  ' Added 12 hours for each month
-        nMoladMonth += 5 ' Hours of the first molad
-        nMoladDayHalokim = Int(nMoladMonth / 24) ' Measuring days since first molad 
-        nMoladHoursHalokim = nMoladMonth Mod 24 ' Actual hours since first molad 
+        nMoladHours = nMoladHoursHalokim + nMoladMonths * 12  ' Added 12 hours for each month
+        nMoladHours += 5 ' Hours of the first molad
+        nMoladDays = Int(nMoladHours / 24) ' Measuring days since first molad 
+        nMoladHoursHalokim = nMoladHours Mod 24 ' Actual hours since first molad 
 
-        nMoladDate = nMoladYear * 29 ' Added 29 days for each month
-        nMoladDate += nMoladDayHalokim  ' Added days since first molad 
+        nMoladDate = nMoladMonths * 29 ' Added 29 days for each month
+        nMoladDate += nMoladDays  ' Added days since first molad 
         nMoladDate += 2  ' Day of the first molad
 
         ' -------------------------------------------------------------
@@ -149,7 +149,7 @@ Module HebrewCalendar
     ''' </summary>
     Function HebToGreg(ByVal nYearH As Integer, ByVal nMonthH As Integer, ByVal nDateH As Integer) As Date
         Dim dt As Date
-        Dim nSum As Integer
+        Dim nDaysOfMonth As Integer
         Dim nMonth As Integer
         Dim nLengthOfYear As Integer
         Dim bIsLeapYear As Boolean
@@ -170,17 +170,17 @@ Module HebrewCalendar
         For nMonth = 1 To nMonthH - 1
             Select Case nMonth
                 Case 1, 5, 8, 10, 12
-                    nSum = 30
+                    nDaysOfMonth = 30
                 Case 4, 7, 9, 11, 13
-                    nSum = 29
+                    nDaysOfMonth = 29
                 Case 6
-                    nSum = IIf(bIsLeapYear, 30, 0)
+                    nDaysOfMonth = IIf(bIsLeapYear, 30, 0)
                 Case 2
-                    nSum = IIf(bShlemah, 30, 29)
+                    nDaysOfMonth = IIf(bShlemah, 30, 29)
                 Case 3
-                    nSum = IIf(bKsidra, 29, 30)
+                    nDaysOfMonth = IIf(bKsidra, 29, 30)
             End Select
-            dt = dt.AddDays(nSum)
+            dt = dt.AddDays(nDaysOfMonth)
         Next
 
         ' The day is not checked. A value past the month's length runs on into the next month.
@@ -191,7 +191,7 @@ Module HebrewCalendar
 
     Function GregToHeb(ByVal dGreg As Date, ByRef nYearH As Integer, ByRef nMonthH As Integer, ByRef nDateH As Integer) As String
         Dim dCycle As Double ' Measures the length of the Jewish Year according to molad
-        Dim nPassargot As Integer
+        Dim nDays As Integer
         Dim nDaysOfMonth As Integer
         Dim dt As Date
         Dim bKsidra, bShlemah, bIsLeapYear As Boolean
@@ -201,11 +201,11 @@ Module HebrewCalendar
         ' The mean year in days is the mean month times 235/19 months.
         dCycle = 29.53059413580247 ' According to molad 
         dCycle *= 12.368421052631579 ' Jewish cycle of 19 years
-        nPassargot = dGreg.Subtract(New DateTime(599266080000000000)).Days ' The difference in days from 1 January 1900
-        nPassargot += 2067025 ' Days since the first molad
+        nDays = dGreg.Subtract(New DateTime(599266080000000000)).Days ' The difference in days from 1 January 1900
+        nDays += 2067025 ' Days since the first molad
 
         ' Now we can calculate the year 
-        nYearH = Int(nPassargot / dCycle) + 1
+        nYearH = Int(nDays / dCycle) + 1
 
         ' Calculate tishrei 1 that matches "nYear"
         dt = HebrewCalendar.Tishrei1(nYearH)
@@ -230,7 +230,7 @@ Module HebrewCalendar
             Loop
         End If
         ' A 0-based day offset inside the found year.
-        nPassargot = dGreg.Subtract(HebrewCalendar.Tishrei1(nYearH)).Days
+        nDays = dGreg.Subtract(HebrewCalendar.Tishrei1(nYearH)).Days
         nLength = LengthOfYear(nYearH)
 
         bKsidra = nLength = 353 Or nLength = 383
@@ -255,7 +255,7 @@ Module HebrewCalendar
             End Select
 
             ' Whole months are taken off until the offset falls inside the current month.
-            If nPassargot >= nDaysOfMonth Then
+            If nDays >= nDaysOfMonth Then
                 bMoreMonths = True
 
                 If bIsLeapYear Or nMonthH <> 5 Then
@@ -264,14 +264,14 @@ Module HebrewCalendar
                     nMonthH = nMonthH + 2
                 End If
 
-                nPassargot -= nDaysOfMonth
+                nDays -= nDaysOfMonth
             Else
                 bMoreMonths = False
             End If
         Loop While bMoreMonths
 
         ' Offset 0 is the first day of the month.
-        nDateH = nPassargot + 1
+        nDateH = nDays + 1
 DoneLooking:
         Dim strDay As String = ""
         Select Case nDateH
