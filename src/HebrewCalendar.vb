@@ -494,10 +494,9 @@ DoneLooking:
     ''' </summary>
     Function ShanaIvrit(ByVal intNum As Integer)
         Dim strNum As String, strIvrit As String
-        Dim strElef As String, strMeot As String, strAssarot As String, strAhadot As String
+        Dim strMeot As String, strAssarot As String, strAhadot As String
         strNum = intNum.ToString
         strIvrit = ""
-        strElef = ""
         strMeot = ""
         strAssarot = ""
         strAhadot = ""
@@ -510,8 +509,6 @@ DoneLooking:
                 strMeot = "תת"
         End Select
 
-
-        strIvrit = strMeot
 
         strAssarot = Mid(strNum, 3, 1)
         Select Case strAssarot
@@ -537,8 +534,6 @@ DoneLooking:
                 strAssarot = "צ"
         End Select
 
-
-        strIvrit = strMeot & strAssarot
 
         strAhadot = Mid(strNum, 4, 1)
         Select Case strAhadot
